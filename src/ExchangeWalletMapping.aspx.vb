@@ -59,7 +59,7 @@ Public Class ExchangeWalletMapping
             result = proxyClient.SaveExchangeWalletMappnig(SessionHelper.LoggedInClientId, uxWalletAcc.Text)
 
 
-            ' A result of zero or less shows no message and leaves the fields as entered.
+            ' A result of zero or less shows an error and leaves the fields as entered.
             If result > 0 Then
                 ' The button label marks whether a stored row existed. Init and Cancel set it to
                 ' "Update" only when the lookup returned one.
@@ -73,6 +73,8 @@ Public Class ExchangeWalletMapping
                     uxCancel_Click(Nothing, Nothing)
                 End If
 
+            Else
+                UserControls.MessageBox.Show("Record Not Saved.")
             End If
         Catch ex As Exception
             UserControls.MessageBox.Show(ex.Message)
