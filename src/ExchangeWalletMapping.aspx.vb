@@ -48,7 +48,6 @@ Public Class ExchangeWalletMapping
     End Sub
     Private Sub uxSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles uxSave.Click
         Dim result As Integer
-        result = CInt(Nothing)
 
         Try
             ' Only an empty box is rejected; spaces pass.
